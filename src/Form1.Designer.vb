@@ -515,6 +515,7 @@ Partial Public Class Form1
         Me.Label25.Size = New System.Drawing.Size(224, 24)
         Me.Label25.Text = "Quick Help"
         Me.Label25.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.ClientSize = New System.Drawing.Size(240, 272)
         Me.Controls.Add(Me.TabControl1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Menu = Me.MainMenu1

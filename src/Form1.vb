@@ -424,11 +424,12 @@ Public Class Form1
         txtX.Text = ""
         txtY.Text = ""
         txtZ.Text = ""
+        a = ""
         xReg = 0
         yReg = 0
         zReg = 0
         Mem1 = ""
-        Mem1a = ""
+        Mem1a = Nothing
 
     End Sub
 
