@@ -229,9 +229,9 @@ Public Class Form1
         ' Y must take the old X before X is overwritten below.
         txtY.Text = txtX.Text
         yReg = xReg
-        ' Text with no ' or " mark is a raw keypad entry, parsed with den as the fraction unit.
-        ' Otherwise Z holds a formatted result, so zReg is pushed instead of re-parsing the text.
-        If InStr(txtZ.Text, "'") = 0 And InStr(txtZ.Text, """") = 0 Then
+        ' Z showing the keypad entry is parsed with den as the fraction unit. Otherwise Z holds a
+        ' result, so zReg is pushed instead of re-parsing the text.
+        If txtZ.Text = a Then
 
             xReg = CDbl(fistd(txtZ.Text, den))
             txtX.Text = dtofis(Str(xReg))
@@ -267,6 +267,7 @@ Public Class Form1
         If txtX.Text = "" Then
             xReg = CDbl(fistd(txtZ.Text, 16))
             txtX.Text = dtofis(Str(xReg))
+            a = ""
         End If
         txtZ.Text = (dtofis(Str(xReg + yReg)))
         zReg = xReg + yReg
@@ -278,6 +279,7 @@ Public Class Form1
         If txtX.Text = "" Then
             xReg = CDbl(fistd(txtZ.Text, 16))
             txtX.Text = dtofis(Str(xReg))
+            a = ""
         End If
         ' Order is Y minus X, e.g. Y=10, X=3 gives 7.
         txtZ.Text = (dtofis(Str(yReg - xReg)))
@@ -290,6 +292,7 @@ Public Class Form1
         If txtX.Text = "" Then
             xReg = CDbl(fistd(txtZ.Text, 16))
             txtX.Text = dtofis(Str(xReg))
+            a = ""
         End If
         ' If either operand is under 1.0 and inches-only is off, the shown product is scaled by
         ' 144 and labelled in^2, e.g. 0.5 x 2 shows 144 in^2.
@@ -338,8 +341,8 @@ Public Class Form1
 
     Private Sub btnSwap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSwap.Click
         Dim s As String
-        Dim t As Single
-        t = CSng(xReg)
+        Dim t As Double
+        t = xReg
         xReg = yReg
         yReg = t
         s = txtX.Text

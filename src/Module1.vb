@@ -60,7 +60,7 @@ Module Module1
         Dim fracstr, outstr, instr As String
         Dim ftt As Integer
         Dim inc, frac As Single
-        Dim intinc As Short
+        Dim intinc As Integer
         Dim intfrac As Short
         Dim fracinc As Single
         Dim fractstr As String

@@ -71,6 +71,8 @@ Public Class CalcTests
             Click(form, form.btn3, form.btn0, form.btn0, form.btn0, form.btn0, form.btnPlus)
             Assert.Equal(" 3'- 0""", form.txtX.Text)
             Assert.Equal(" 3'- 0""", form.txtZ.Text)
+            Click(form, form.btn1)
+            Assert.Equal("1", form.txtZ.Text)
         End Using
     End Sub
 
@@ -94,6 +96,8 @@ Public Class CalcTests
             Assert.Equal(" 3'- 0""", form.txtY.Text)
             Click(form, form.btnPlus)
             Assert.Equal(" 10'- 0""", form.txtZ.Text)
+            Click(form, form.btnDiv, form.btnEnter)
+            Assert.Equal(" 5 5/32""", form.txtX.Text)
         End Using
     End Sub
 
