@@ -1,24 +1,20 @@
 Module Module1
     Public inchOnlyFlag As Boolean = False
 
-    Public Function modfistodf(ByVal fis As String, ByVal dem As Integer) As String
+    Public Function modfistodf(ByVal fis As String, ByVal den As Integer) As String
         Dim dec As Double = Val(fis)
         Dim ftt As Double = Fix(dec / 10000)
-        Dim ftt1 As Double = ((Fix(dec / 100) - (Fix(dec / 10000) * 100)) / 12)
-        Dim ftt2 As String
-        ' Example: "50308" with dem 16 gives 5 + 3/12 + 8/192 = 5.2917 ft.
-        Dim ins = (dec - (Fix(dec / 100) * 100)) / (12 * dem)
+        Dim inc As Double = ((Fix(dec / 100) - (Fix(dec / 10000) * 100)) / 12)
+        ' Example: "50308" with den 16 gives 5 + 3/12 + 8/192 = 5.2917 ft.
+        Dim nume = (dec - (Fix(dec / 100) * 100)) / (12 * den)
         ' Str puts a leading space before non-negative numbers, and Trim removes it.
-        ftt2 = Trim(Str(ftt + ftt1 + ins))
-        Return ftt2
+        Return Trim(Str(ftt + inc + nume))
     End Function
     Public Function fistd(ByRef fis As String, ByVal den As Integer) As String
         Dim ftt As Double
         Dim inc As Double
-        Dim fractstr As String = ""
         If fis = "" Then fis = "0"
 
-        Dim prechar As Integer
         Dim pos As Boolean
         ' Expects the minus sign as the first character, which is dropped.
         If fis.IndexOf("-") > -1 Then
@@ -31,7 +27,7 @@ Module Module1
         fis = LTrim(fis)
         ' Pads with spaces to at least five characters so the Left and Mid offsets stay positive.
         ' The last two digits are the numerator, the two before them inches, and the rest feet.
-        fis = padout(fis, 4 - prechar)
+        fis = padout(fis, 4)
         If Not inchOnlyFlag Then
             ftt = Val(Left(fis, Len(fis) - 4))
             inc = Val(Mid(fis, Len(fis) - 3, 2)) / 12
@@ -52,25 +48,24 @@ Module Module1
             str = "-" + str
         End If
 
-        fractstr = str
-        Return fractstr
+        Return str
     End Function
     Function dtofis(ByRef dfs As String) As String
         Dim dfss As Single
-        Dim fracstr, outstr, instr As String
+        Dim feetstr, outstr, instr As String
         Dim ftt As Integer
         Dim inc, frac As Single
         Dim intinc As Integer
         Dim intfrac As Short
         Dim fracinc As Single
         Dim fractstr As String
-        Dim check2 As Boolean
+        Dim marked As Boolean
         Try
             instr = ""
             dfss = Val(dfs)
-            If dfss < 0 Then check2 = True Else check2 = False
+            If dfss < 0 Then marked = True Else marked = False
             ' Out-of-range values get the same "- " marker as negatives.
-            If dfss < -32767.0 Or dfss > 32767.0 Then check2 = True
+            If dfss < -32767.0 Or dfss > 32767.0 Then marked = True
             dfss = Math.Abs(dfss)
             ftt = Fix(dfss)
             If Not inchOnlyFlag Then
@@ -108,7 +103,7 @@ Module Module1
             Else
                 instr = ""
             End If
-            If ftt > 0 Then fracstr = Str(ftt) : fracstr += "'-" Else fracstr = ""
+            If ftt > 0 Then feetstr = Str(ftt) : feetstr += "'-" Else feetstr = ""
             Select Case intfrac
                 Case 1
                     fractstr = "1/32"
@@ -176,12 +171,12 @@ Module Module1
                     fractstr = "32/32"
             End Select
             If fractstr = "" Then
-                outstr = fracstr + instr + Chr(34)
+                outstr = feetstr + instr + Chr(34)
             Else
-                outstr = fracstr + instr + " " + fractstr + Chr(34)
+                outstr = feetstr + instr + " " + fractstr + Chr(34)
             End If
 
-            If check2 Then outstr = "- " + outstr
+            If marked Then outstr = "- " + outstr
             dtofis = outstr
         Catch ex As Exception
             MsgBox(ex.ToString)
