@@ -237,7 +237,7 @@ Public Class Form1
             txtX.Text = dtofis(Str(xReg))
         Else
             txtX.Text = dtofis(Str(zReg))
-            xReg = (zReg)
+            xReg = zReg
         End If
 
 
@@ -250,13 +250,13 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Both the display text and the number are stored, so a recall restores X exactly as it
         ' was shown.
-        Mem1 = (txtX.Text)
-        Mem1a = (CStr(xReg))
+        Mem1 = txtX.Text
+        Mem1a = CStr(xReg)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        txtX.Text = ((Mem1))
-        xReg = (CDbl(Mem1a))
+        txtX.Text = Mem1
+        xReg = CDbl(Mem1a)
 
 
     End Sub
@@ -269,7 +269,7 @@ Public Class Form1
             txtX.Text = dtofis(Str(xReg))
             a = ""
         End If
-        txtZ.Text = (dtofis(Str(xReg + yReg)))
+        txtZ.Text = dtofis(Str(xReg + yReg))
         zReg = xReg + yReg
 
 
@@ -282,7 +282,7 @@ Public Class Form1
             a = ""
         End If
         ' Order is Y minus X, e.g. Y=10, X=3 gives 7.
-        txtZ.Text = (dtofis(Str(yReg - xReg)))
+        txtZ.Text = dtofis(Str(yReg - xReg))
         zReg = yReg - xReg
 
 
@@ -300,7 +300,7 @@ Public Class Form1
             inchOnlyFlag = True
             txtZ.Text = dtofis(Str(xReg * yReg * 144.0)) & " in^2"
         Else
-            txtZ.Text = (dtofis(Str(xReg * yReg)))
+            txtZ.Text = dtofis(Str(xReg * yReg))
 
         End If
         ' zReg keeps the unscaled product even when the display was scaled by 144.
@@ -321,7 +321,7 @@ Public Class Form1
             MsgBox("X can not be 0")
         Else
             ' The quotient is shown with Str, not in feet-and-inch form.
-            txtZ.Text = (Str(yReg / xReg))
+            txtZ.Text = Str(yReg / xReg)
             zReg = yReg / xReg
         End If
 
@@ -330,7 +330,7 @@ Public Class Form1
 
     Private Sub btnDis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDis.Click
         ' Diagonal as sqrt(X^2 + Y^2), e.g. 3 and 4 give 5.
-        txtZ.Text = (dtofis(Str(Sqrt(xReg ^ 2.0 + yReg ^ 2.0))))
+        txtZ.Text = dtofis(Str(Sqrt(xReg ^ 2.0 + yReg ^ 2.0)))
         zReg = Sqrt(xReg ^ 2.0 + yReg ^ 2.0)
     End Sub
 
