@@ -27,7 +27,7 @@ Public Class DeviceID
    Public Shared Function GetDeviceID() As String
 
       Dim DeviceIDOutput As Byte()
-      Dim OutputBuffer As Integer
+      Dim OutputBufferSize As Integer
       Dim BytesReturned As Integer
       Dim Result As Boolean = False
 
@@ -41,14 +41,14 @@ Public Class DeviceID
 
       ReDim DeviceIDOutput(19)
       Result = False
-      OutputBuffer = DeviceIDOutput.Length
-      BitConverter.GetBytes(OutputBuffer).CopyTo(DeviceIDOutput, 0)
+      OutputBufferSize = DeviceIDOutput.Length
+      BitConverter.GetBytes(OutputBufferSize).CopyTo(DeviceIDOutput, 0)
 
       BytesReturned = 0
 
       Do While (Result = False)
          Result = KernelIoControl(IOCTL_HAL_GET_DEVICEID, _
-                                  IntPtr.Zero, 0, DeviceIDOutput, OutputBuffer, _
+                                  IntPtr.Zero, 0, DeviceIDOutput, OutputBufferSize, _
                                   BytesReturned)
 
          If (Result = False) Then
@@ -59,10 +59,10 @@ Public Class DeviceID
                Case ERROR_NOT_SUPPORTED
                   Return "Not Supported"
                Case ERROR_INSUFFICIENT_BUFFER
-                  OutputBuffer = BitConverter.ToInt32(DeviceIDOutput, 0)
+                  OutputBufferSize = BitConverter.ToInt32(DeviceIDOutput, 0)
 
-                  ReDim DeviceIDOutput(OutputBuffer)
-                  BitConverter.GetBytes(OutputBuffer).CopyTo(DeviceIDOutput, 0)
+                  ReDim DeviceIDOutput(OutputBufferSize)
+                  BitConverter.GetBytes(OutputBufferSize).CopyTo(DeviceIDOutput, 0)
                Case Else
                   Throw New Win32Exception(lastError, _
                                            "Unexpected error")
@@ -86,7 +86,7 @@ Public Class DeviceID
                   dwPlatformIDOffset + dwPlatformIDSize - 1
          sb.Append(String.Format("{0:X2}", DeviceIDOutput(i)))
       Next
-      Return (sb.ToString)
+      Return sb.ToString
 
    End Function
 
